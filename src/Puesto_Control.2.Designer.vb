@@ -1,0 +1,57 @@
+Partial Class Puesto_Control
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents ComboBoxProd As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBoxCanPro As System.Windows.Forms.TextBox
+    Friend WithEvents DataGrid1 As System.Windows.Forms.DataGrid
+    Friend WithEvents DataGridTableStyle1 As System.Windows.Forms.DataGridTableStyle
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents ButtonEliminarProd As System.Windows.Forms.Button
+    Friend WithEvents ButtonEditarProd As System.Windows.Forms.Button
+    Friend WithEvents ButtonAgregarProd As System.Windows.Forms.Button
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBoxCamMac As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPorMac As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxCapMac As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxOviMac As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxEquMac As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxAves As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxCamHem As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPorHem As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxCapHem As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxOviHem As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxEquHem As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxBovMac As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxBovHem As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents ButtonCerrar As System.Windows.Forms.Button
+    Friend WithEvents TextBoxObserv As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBoxMedSanit As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxConclu As System.Windows.Forms.ComboBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBoxCFumiga As System.Windows.Forms.TextBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxPlaca2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPlaca1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxNumLicencia As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTransDNI As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBoxTipoTrans As System.Windows.Forms.ComboBox
+End Class

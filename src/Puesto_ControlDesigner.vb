@@ -1,0 +1,4 @@
+Partial Class Puesto_Control
+    Inherits System.Windows.Forms.Form
+
+End Class
