@@ -21,6 +21,10 @@ Partial Public Class Puesto_Control
         Me.Hide()
     End Sub
 
+    Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        A_Destru.Show()
+    End Sub
+
     Private Sub ComboBoxTipoCSTI_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxTipoCSTI.SelectedIndexChanged
         ' The tab choice depends on the last character of the trimmed type text. "A" shows the
         ' animal counts tab, and anything else shows the product tab. If the text is empty or

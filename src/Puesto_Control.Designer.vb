@@ -170,6 +170,7 @@ Partial Class Puesto_Control
         'ComboBoxProd
         '
         Me.ComboBoxProd.Enabled = False
+        Me.ComboBoxProd.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxProd.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxProd.Location = New System.Drawing.Point(35, 23)
         Me.ComboBoxProd.Name = "ComboBoxProd"
@@ -517,7 +518,6 @@ Partial Class Puesto_Control
         Me.Button4.Size = New System.Drawing.Size(104, 18)
         Me.Button4.TabIndex = 40
         Me.Button4.Text = "Destrucción "
-        Me.Button4.Visible = False
         '
         'Button3
         '
@@ -580,6 +580,7 @@ Partial Class Puesto_Control
         'ComboBoxMedSanit
         '
         Me.ComboBoxMedSanit.Enabled = False
+        Me.ComboBoxMedSanit.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxMedSanit.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxMedSanit.Location = New System.Drawing.Point(98, 41)
         Me.ComboBoxMedSanit.Name = "ComboBoxMedSanit"
@@ -588,6 +589,7 @@ Partial Class Puesto_Control
         '
         'ComboBoxConclu
         '
+        Me.ComboBoxConclu.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxConclu.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxConclu.Location = New System.Drawing.Point(98, 12)
         Me.ComboBoxConclu.Name = "ComboBoxConclu"
@@ -739,6 +741,7 @@ Partial Class Puesto_Control
         'ComboBoxTipoTrans
         '
         Me.ComboBoxTipoTrans.Enabled = False
+        Me.ComboBoxTipoTrans.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxTipoTrans.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxTipoTrans.Location = New System.Drawing.Point(68, 99)
         Me.ComboBoxTipoTrans.Name = "ComboBoxTipoTrans"
@@ -932,6 +935,7 @@ Partial Class Puesto_Control
         'ComboBoxDistOrigen
         '
         Me.ComboBoxDistOrigen.Enabled = False
+        Me.ComboBoxDistOrigen.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxDistOrigen.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxDistOrigen.Location = New System.Drawing.Point(93, 113)
         Me.ComboBoxDistOrigen.Name = "ComboBoxDistOrigen"
@@ -941,6 +945,7 @@ Partial Class Puesto_Control
         'ComboBoxDistDestino
         '
         Me.ComboBoxDistDestino.Enabled = False
+        Me.ComboBoxDistDestino.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxDistDestino.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxDistDestino.Location = New System.Drawing.Point(93, 219)
         Me.ComboBoxDistDestino.Name = "ComboBoxDistDestino"
@@ -950,6 +955,7 @@ Partial Class Puesto_Control
         'ComboBoxProvDestino
         '
         Me.ComboBoxProvDestino.Enabled = False
+        Me.ComboBoxProvDestino.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxProvDestino.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxProvDestino.Location = New System.Drawing.Point(93, 198)
         Me.ComboBoxProvDestino.Name = "ComboBoxProvDestino"
@@ -959,6 +965,7 @@ Partial Class Puesto_Control
         'ComboBoxDptoDestino
         '
         Me.ComboBoxDptoDestino.Enabled = False
+        Me.ComboBoxDptoDestino.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxDptoDestino.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxDptoDestino.Location = New System.Drawing.Point(93, 177)
         Me.ComboBoxDptoDestino.Name = "ComboBoxDptoDestino"
@@ -968,6 +975,7 @@ Partial Class Puesto_Control
         'ComboBoxUso
         '
         Me.ComboBoxUso.Enabled = False
+        Me.ComboBoxUso.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxUso.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxUso.Location = New System.Drawing.Point(93, 135)
         Me.ComboBoxUso.Name = "ComboBoxUso"
@@ -977,6 +985,7 @@ Partial Class Puesto_Control
         'ComboBoxProvOrigen
         '
         Me.ComboBoxProvOrigen.Enabled = False
+        Me.ComboBoxProvOrigen.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxProvOrigen.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxProvOrigen.Location = New System.Drawing.Point(93, 92)
         Me.ComboBoxProvOrigen.Name = "ComboBoxProvOrigen"
@@ -986,6 +995,7 @@ Partial Class Puesto_Control
         'ComboBoxDptoOrigen
         '
         Me.ComboBoxDptoOrigen.Enabled = False
+        Me.ComboBoxDptoOrigen.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxDptoOrigen.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxDptoOrigen.Location = New System.Drawing.Point(93, 71)
         Me.ComboBoxDptoOrigen.Name = "ComboBoxDptoOrigen"
@@ -1137,6 +1147,7 @@ Partial Class Puesto_Control
         '
         'ComboBoxTipoCSTI
         '
+        Me.ComboBoxTipoCSTI.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxTipoCSTI.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxTipoCSTI.Location = New System.Drawing.Point(88, 211)
         Me.ComboBoxTipoCSTI.Name = "ComboBoxTipoCSTI"

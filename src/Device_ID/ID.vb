@@ -55,7 +55,7 @@ Public Class ID
     ''' </summary>
     ''' <param name="backSlash">"\" al final de la ruta.</param>
     Public Function DLLPath(Optional ByVal backSlash As Boolean = False) As String
-        Dim r As String = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase.ToString()) 'Ruta sin utlima "\"
+        Dim r As String = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location) 'Ruta sin utlima "\"
         If backSlash Then r &= "\"
         Return r
     End Function
