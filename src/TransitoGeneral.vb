@@ -33,7 +33,8 @@ Partial Public Class TransitoGeneral
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
-        If DataGrid1.CurrentRowIndex = -1 Then
+        ' The grid's own row index stays 0 on an empty list under Mono; its list position is -1 there.
+        If DataGrid1.BindingContext(DataGrid1.DataSource).Position = -1 Then
             MessageBox.Show("Seleccione registro a editar")
             Return
         End If

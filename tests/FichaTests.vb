@@ -1,0 +1,113 @@
+''' <summary>The record jobs of Puesto_Control and PC_precinto, reached from the list as the program joins them.</summary>
+Public Class FichaTests
+    ''' <summary>A saved product record, with its CSTI, two seals and one product line.</summary>
+    Private Const FichaGuardada As String =
+        "INSERT INTO PUESTO_CONTROL_SUP (FICHA_ID, CODI_SEDE_SED, NUME_CSTI_TRA, LUGAR_ORIGEN, DEPARTAMENTO_ORIGEN, PROVINCIA_ORIGEN, DISTRITO_ORIGEN, DEPARTAMENTO_DESTINO, PROVINCIA_DESTINO, DISTRITO_DESTINO, USO_PROPOSITO, CERTIFICADO_FUMIGACION, PRECINTO_SEGURIDAD_FLAG, TIPO_TRANSPORTE, NOMBRE_TRANSPORTISTA, PLACA, FICHA_ESTADO, NOMBRE_PRODUCTOR, BOVINO_HEMBRA, CONCLUSION, OBSERVADO, TIPO_CSTI_TRANSITO) VALUES " &
+        "(3, '024', 'P200', 'NO', '21', '07', '02', '15', '01', '42', 'B', 'D-33', 'S', 'A', 'LUIS HUAMAN', 'X3L-452', 'ABIERTO', 'LACTEOS SAC', 4, 'DESFAVORABLE', 'COM', 'P');" &
+        "INSERT INTO PUESTO_CONTROL_SUP_PRECINTO VALUES (3, 1, 'S-1', '1', 'NO'), (3, 2, 'S-2', '1', 'NO');" &
+        "INSERT INTO PUESTO_CONTROL_SUP_PRODUCTOS VALUES ('024', 'P200', 12, 30, '1', 3, 1);"
+
+    ''' <summary>Opens a new record from the list and fills its choices by hand, with no CSTI.</summary>
+    Private Shared Sub NuevaFichaCompleta()
+        AbrirNueva()
+        With Formas.Puesto_Control
+            .ComboBoxTipoCSTI.SelectedIndex = 1
+            .RadioButtonCSTI_No.Checked = True
+            Elegir(.ComboBoxDptoOrigen, "21")
+            Elegir(.ComboBoxProvOrigen, "07")
+            Elegir(.ComboBoxDistOrigen, "02")
+            Elegir(.ComboBoxDptoDestino, "15")
+            Elegir(.ComboBoxProvDestino, "01")
+            Elegir(.ComboBoxDistDestino, "42")
+            Elegir(.ComboBoxUso, "C")
+            Elegir(.ComboBoxTipoTrans, "F")
+            Elegir(.ComboBoxConclu, "DESFAVORABLE")
+            Elegir(.ComboBoxMedSanit, "RETORNO")
+            .TextBoxTransportista.Text = "ana ruiz"
+            .TextBoxTransDNI.Text = "4455"
+            .TextBoxPlaca1.Text = "abc-123"
+        End With
+    End Sub
+
+    ''' <summary>Chooses the n-th row of the list and edits it.</summary>
+    Private Shared Sub Editar(ByVal fila As Integer)
+        Formas.TransitoGeneral.DataGrid1.CurrentRowIndex = fila
+        Formas.TransitoGeneral.MenuItem2.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Nuevo_GrabaLaFichaConSusPrecintosYProductos()
+        EnPrograma(Filas & "INSERT INTO PUESTO_CONTROL_SUP (FICHA_ID) VALUES (6);",
+            Sub()
+                NuevaFichaCompleta()
+                With Formas.Puesto_Control
+                    Assert.Equal("7", .TextBoxNFicha.Text)
+                    Assert.Equal({"024", "LIMACALLAO", "JUAN PEREZ GOMEZ", "4499", "DESAGUADERO", "ABIERTO"},
+                                 {.TextBoxCodSede.Text, .TextBoxSedeDesc.Text, .TextBoxDescEspe.Text, .TextBoxCodEspe.Text, .TextBoxPControl.Text, .TextBoxEstado.Text})
+                    Assert.Equal({"LIMA 15", "PUNO 21"}, Lista(.ComboBoxDptoOrigen))
+                    Assert.Equal({"LECHE -11-LT", "QUESO -12-KG"}, Lista(.ComboBoxProd))
+                    Clic(.ButtonPrecinto)
+                    Formas.PC_precinto.TextBoxPrecinto.Text = "S-1"
+                    Clic(Formas.PC_precinto.ButtonAgregarPre)
+                    Formas.PC_precinto.TextBoxPrecinto.Text = "S-2"
+                    Clic(Formas.PC_precinto.ButtonAgregarPre)
+                    Formas.PC_precinto.MenuItem1.PerformClick()
+                    Elegir(.ComboBoxProd, "12-KG")
+                    .TextBoxCanPro.Text = "30"
+                    Clic(.ButtonAgregarProd)
+                    .MenuItem1.PerformClick()
+                    Assert.False(.Visible)
+                End With
+                Assert.Empty(Mensajes)
+                Dim ficha As DataRow = Consultar("SELECT * FROM PUESTO_CONTROL_SUP WHERE FICHA_ID = 7").Rows(0)
+                Assert.Equal({"024", "", "21", "07", "02", "15", "01", "42", "C", "S", "F", "ANA RUIZ", "4455", "ABC-123", "ABIERTO", "4499", "07", "DESFAVORABLE", "RET", "P"},
+                             {1, 2, 4, 5, 6, 7, 8, 9, 11, 13, 16, 17, 18, 23, 28, 29, 32, 46, 47, 53}.Select(Function(c) ficha(c).ToString))
+                Assert.Equal({"1 S-1 NO", "2 S-2 NO"}, Leer("SELECT SECUENCIAL, PRECINTO, ID FROM PUESTO_CONTROL_SUP_PRECINTO WHERE FICHA_ID = 7"))
+                Assert.Equal({"024 12 30 1"}, Leer("SELECT CODIGO_SEDE, CODIGO_PRODUCTO, CANTIDAD_PRODUCTO, SECUENCIAL FROM PUESTO_CONTROL_SUP_PRODUCTOS WHERE FICHA_ID = 7"))
+                Assert.True(Formas.TransitoGeneral.Visible)
+                Assert.Equal(2, CType(Formas.TransitoGeneral.DataGrid1.DataSource, DataTable).Rows.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Grabar_SinElegirAvisaYNoGrabaNada()
+        EnPrograma(Filas,
+            Sub()
+                NuevaFichaCompleta()
+                Formas.Puesto_Control.MenuItem1.PerformClick()
+                Formas.TransitoGeneral.MenuItem1.PerformClick()
+                Formas.Puesto_Control.MenuItem1.PerformClick()
+                Assert.Equal(1, Mensajes.Count)
+                For Each falta As String In {"Departamento de Origen", "Provincia de Origen", "Distrito de Origen", "Departamento de Destino", "Provincia de Destino", "Distrito de Destino", "Tipo de Transporte", "Uso o Propósito", "Dictamen"}
+                    Assert.Contains("Seleccione un" & If(falta.StartsWith("P"), "a ", " ") & falta, Mensajes(0))
+                Next
+                Assert.True(Formas.Puesto_Control.Visible)
+                Assert.Equal({"1"}, Leer("SELECT COUNT(*) FROM PUESTO_CONTROL_SUP"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Editar_CargaLaFichaYGrabarLaActualiza()
+        EnPrograma(Filas & FichaGuardada & "INSERT INTO PUESTO_CONTROL_SUP (FICHA_ID, CODI_SEDE_SED) VALUES (1, '024');",
+            Sub()
+                Formas.Login.MenuItem1.PerformClick()
+                Editar(1)
+                With Formas.Puesto_Control
+                    Assert.True(.Visible)
+                    Assert.Equal({"3", "ABIERTO", "P200", "D-33", "LUIS HUAMAN", "X3L-452", "LACTEOS SAC", "4"},
+                                 {.TextBoxNFicha.Text, .TextBoxEstado.Text, .TextBoxCSTI.Text, .TextBoxCFumiga.Text, .TextBoxTransportista.Text, .TextBoxPlaca1.Text, .TextBoxProductor.Text, .TextBoxBovHem.Text})
+                    Assert.Equal({"PUNO 21", "CHUCUITO 07", "DESAGUADERO 02", "LIMA 15", "LIMA 01", "SMP 42", "Beneficio B", "Camioneta A", "DESFAVORABLE", "COMISO", "Producto P"},
+                                 {.ComboBoxDptoOrigen, .ComboBoxProvOrigen, .ComboBoxDistOrigen, .ComboBoxDptoDestino, .ComboBoxProvDestino, .ComboBoxDistDestino, .ComboBoxUso, .ComboBoxTipoTrans, .ComboBoxConclu, .ComboBoxMedSanit, .ComboBoxTipoCSTI}.Select(Function(c) Compacto(c.Text)))
+                    Assert.True(.RadioButtonPre1.Checked)
+                    Assert.Equal({"S-1 NO", "S-2 NO"}, Formas.PC_precinto.tablaPrecinto.Rows.Cast(Of DataRow).Select(AddressOf Compacto))
+                    Assert.Equal({"QUESO -12-KG KG 30"}, .tablaProd.Rows.Cast(Of DataRow).Select(AddressOf Compacto))
+                    .TextBoxObserv.Text = "revisado"
+                    .MenuItem1.PerformClick()
+                End With
+                Assert.Empty(Mensajes)
+                Assert.Equal({"1 ", "3 REVISADO"}, Leer("SELECT FICHA_ID, OBSERVACION FROM PUESTO_CONTROL_SUP ORDER BY FICHA_ID"))
+                Assert.Equal({"1 S-1", "2 S-2"}, Leer("SELECT SECUENCIAL, PRECINTO FROM PUESTO_CONTROL_SUP_PRECINTO"))
+                Assert.Equal({"12 30 1"}, Leer("SELECT CODIGO_PRODUCTO, CANTIDAD_PRODUCTO, SECUENCIAL FROM PUESTO_CONTROL_SUP_PRODUCTOS"))
+            End Sub)
+    End Sub
+End Class
