@@ -225,7 +225,9 @@ Partial Public Class Puesto_Control
                     End If
                 Next
 
-                ' The @csti parameter added above is still on the command and is reused here.
+                ' Choosing the combos above ran their handlers, which clear the shared command's
+                ' parameters, so @csti is added again for the seal and product queries.
+                command.Parameters.AddWithValue("@csti", TextBoxCSTI.Text.ToString)
                 command.CommandText = "SELECT NUME_PREC_TRA FROM DEFENSA_PRECINTO WHERE NUME_CSTI_TRA = @csti"
                 adapter.SelectCommand = command
                 dtset3.Tables.Clear()
