@@ -110,4 +110,219 @@ Public Class FichaTests
                 Assert.Equal({"12 30 1"}, Leer("SELECT CODIGO_PRODUCTO, CANTIDAD_PRODUCTO, SECUENCIAL FROM PUESTO_CONTROL_SUP_PRODUCTOS"))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Ubicaciones_LlenanProvinciasYDistritos()
+        EnPrograma(Filas,
+            Sub()
+                AbrirNueva()
+                With Formas.Puesto_Control
+                    .RadioButtonCSTI_No.Checked = True
+                    Elegir(.ComboBoxDptoOrigen, "21")
+                    Assert.Equal({"PUNO 01", "CHUCUITO 07"}, Lista(.ComboBoxProvOrigen))
+                    Elegir(.ComboBoxProvOrigen, "07")
+                    Assert.Equal({"JULI 01", "DESAGUADERO 02"}, Lista(.ComboBoxDistOrigen))
+                    Elegir(.ComboBoxDptoDestino, "15")
+                    Assert.Equal({"LIMA 01"}, Lista(.ComboBoxProvDestino))
+                    Elegir(.ComboBoxProvDestino, "01")
+                    Assert.Equal({"SMP 42"}, Lista(.ComboBoxDistDestino))
+                End With
+                Assert.Empty(Mensajes)
+            End Sub)
+    End Sub
+
+    ''' <summary>Chooses the CSTI type and looks the number up.</summary>
+    Private Shared Sub Buscar(ByVal tipo As Integer, ByVal csti As String)
+        AbrirNueva()
+        With Formas.Puesto_Control
+            .ComboBoxTipoCSTI.SelectedIndex = tipo
+            .RadioButtonCSTI_SI.Checked = True
+            .TextBoxCSTI.Text = csti
+            Clic(.ButtonBuscarCSTI)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub BuscarCSTI_AnimalLlenaLaFichaYSusPrecintos()
+        EnPrograma(Filas,
+            Sub()
+                Buscar(0, "A100")
+                With Formas.Puesto_Control
+                    Assert.Equal({"Se Cargaron los datos correctamente"}, Mensajes)
+                    Assert.Equal({"Ok", "D-22", "PEDRO CONDORI", "40112233", "Q401", "V2K-881", "V2K-882", "ROSA MAMANI", "PR-61"},
+                                 {.LabelCSTIResultado.Text, .TextBoxCFumiga.Text, .TextBoxTransportista.Text, .TextBoxTransDNI.Text, .TextBoxNumLicencia.Text, .TextBoxPlaca1.Text, .TextBoxPlaca2.Text, .TextBoxProductor.Text, .TextBoxNumPrecinto.Text})
+                    Assert.Equal({"PUNO 21", "CHUCUITO 07", "DESAGUADERO 02", "LIMA 15", "LIMA 01", "SMP 42", "Beneficio B", "Camión C"},
+                                 {.ComboBoxDptoOrigen, .ComboBoxProvOrigen, .ComboBoxDistOrigen, .ComboBoxDptoDestino, .ComboBoxProvDestino, .ComboBoxDistDestino, .ComboBoxUso, .ComboBoxTipoTrans}.Select(Function(c) Compacto(c.Text)))
+                    Assert.Equal({"4", "2", "0", "1", "10", "3", "6", "2", "7"},
+                                 {.TextBoxBovHem, .TextBoxBovMac, .TextBoxEquHem, .TextBoxEquMac, .TextBoxOviHem, .TextBoxOviMac, .TextBoxPorHem, .TextBoxPorMac, .TextBoxAves}.Select(Function(c) c.Text))
+                    Assert.True(.TextBoxBovHem.ReadOnly)
+                    Assert.False(.ComboBoxDptoOrigen.Enabled)
+                    Assert.True(.RadioButtonPre1.Checked)
+                End With
+                With Formas.PC_precinto
+                    Assert.Equal({"PR-61 SI", "PR-62 SI"}, .tablaPrecinto.Rows.Cast(Of DataRow).Select(AddressOf Compacto))
+                    .DataGrid1.CurrentRowIndex = 0
+                    Clic(.ButtonEliminarPre)
+                    Assert.Equal("Este precinto no se puede eliminar", Mensajes.Last)
+                    Assert.Equal(2, .tablaPrecinto.Rows.Count)
+                End With
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BuscarCSTI_ProductoLlenaLosProductosDeSuSede()
+        EnPrograma(Filas,
+            Sub()
+                Buscar(1, "P200")
+                Assert.Equal({"Se Cargaron los datos correctamente"}, Mensajes)
+                Assert.Equal({"QUESO -12-KG KG 150", "LECHE -11-LT LT 400"}, Formas.Puesto_Control.tablaProd.Rows.Cast(Of DataRow).Select(AddressOf Compacto))
+                Assert.True(Formas.Puesto_Control.RadioButtonPre2.Checked)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BuscarCSTI_DesconocidoAbreLosCamposObligatorios()
+        EnPrograma(Filas,
+            Sub()
+                Buscar(0, "Z999")
+                With Formas.Puesto_Control
+                    Assert.Equal({"No se encontro CSTI ingrese los datos"}, Mensajes)
+                    Assert.Equal("X", .LabelCSTIResultado.Text)
+                    Assert.True(.ComboBoxDptoOrigen.Enabled)
+                    Assert.False(.TextBoxTransportista.ReadOnly)
+                    Assert.Equal(Drawing.Color.Red, .TextBoxTransportista.BackColor)
+                    Assert.Equal(Drawing.Color.Red, .TextBoxPlaca1.BackColor)
+                End With
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Precintos_AgregarEliminarYRegresar()
+        EnPrograma(Filas,
+            Sub()
+                AbrirNueva()
+                Clic(Formas.Puesto_Control.ButtonPrecinto)
+                With Formas.PC_precinto
+                    Assert.True(.Visible)
+                    For Each precinto As String In {"S-1", "S-2", "S-3"}
+                        .TextBoxPrecinto.Text = precinto
+                        Clic(.ButtonAgregarPre)
+                    Next
+                    .DataGrid1.CurrentRowIndex = 0
+                    Clic(.ButtonEliminarPre)
+                    Assert.Equal({"S-2 NO", "S-3 NO"}, .tablaPrecinto.Rows.Cast(Of DataRow).Select(AddressOf Compacto))
+                    .MenuItem1.PerformClick()
+                    Assert.False(.Visible)
+                End With
+                Assert.True(Formas.Puesto_Control.Visible)
+                Assert.Equal("S-2", Formas.Puesto_Control.TextBoxNumPrecinto.Text)
+                Assert.Empty(Mensajes)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Productos_AgregarEditarYEliminar()
+        EnPrograma(Filas,
+            Sub()
+                AbrirNueva()
+                With Formas.Puesto_Control
+                    .ComboBoxTipoCSTI.SelectedIndex = 1
+                    .RadioButtonCSTI_No.Checked = True
+                    Clic(.ButtonAgregarProd)
+                    Assert.Equal({"Seleccione un Producto"}, Mensajes)
+                    Elegir(.ComboBoxProd, "11-LT")
+                    .TextBoxCanPro.Text = "5"
+                    Clic(.ButtonAgregarProd)
+                    Elegir(.ComboBoxProd, "12-KG")
+                    .TextBoxCanPro.Text = "7"
+                    Clic(.ButtonAgregarProd)
+                    .DataGrid1.CurrentRowIndex = 0
+                    Clic(.ButtonEditarProd)
+                    Assert.Equal({"LECHE -11-LT", "5", "Guardar"}, {Compacto(.ComboBoxProd.Text), .TextBoxCanPro.Text, .ButtonAgregarProd.Text})
+                    .TextBoxCanPro.Text = "8"
+                    Clic(.ButtonAgregarProd)
+                    Assert.Equal({"LECHE -11-LT LT 8", "QUESO -12-KG KG 7"}, .tablaProd.Rows.Cast(Of DataRow).Select(AddressOf Compacto))
+                    .DataGrid1.CurrentRowIndex = 1
+                    Clic(.ButtonEliminarProd)
+                    Assert.Equal({"LECHE -11-LT LT 8"}, .tablaProd.Rows.Cast(Of DataRow).Select(AddressOf Compacto))
+                End With
+                Assert.Single(Mensajes)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Cerrar_LaFichaGrabadaVuelveBloqueada()
+        EnPrograma(Filas & FichaGuardada,
+            Sub()
+                Formas.Login.MenuItem1.PerformClick()
+                Editar(0)
+                Clic(Formas.Puesto_Control.ButtonCerrar)
+                Formas.Puesto_Control.MenuItem1.PerformClick()
+                Assert.Equal({"CERRADO"}, Leer("SELECT FICHA_ESTADO FROM PUESTO_CONTROL_SUP"))
+                Editar(0)
+                With Formas.Puesto_Control
+                    Assert.Equal("CERRADO", .TextBoxEstado.Text)
+                    Assert.False(.MenuItem1.Enabled)
+                    Assert.False(.ComboBoxConclu.Enabled)
+                    Assert.False(.ButtonBuscarCSTI.Enabled)
+                    Assert.False(.RadioButtonCSTI_SI.Enabled)
+                End With
+                Assert.Empty(Mensajes)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TipoYDictamen_MuestranSuPestanaYMedida()
+        EnPrograma(Filas,
+            Sub()
+                AbrirNueva()
+                With Formas.Puesto_Control
+                    .ComboBoxTipoCSTI.SelectedIndex = 0
+                    Assert.Equal({"Animal", ""}, {.TabPage5.Text, .TabPage6.Text})
+                    .ComboBoxTipoCSTI.SelectedIndex = 1
+                    Assert.Equal({"", "Producto"}, {.TabPage5.Text, .TabPage6.Text})
+                    Elegir(.ComboBoxConclu, "DESFAVORABLE")
+                    Assert.True(.ComboBoxMedSanit.Enabled)
+                    .ComboBoxConclu.SelectedIndex = 0
+                    Assert.False(.ComboBoxMedSanit.Enabled)
+                End With
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Salir_PreguntaSoloConLaFichaAbierta()
+        EnPrograma(Filas & FichaGuardada.Replace("'ABIERTO'", "'CERRADO'"),
+            Sub()
+                AbrirNueva()
+                Respuesta = DialogResult.Cancel
+                Formas.Puesto_Control.MenuItem2.PerformClick()
+                Assert.Contains("¿DESEA CONTINUAR?", Mensajes.Single)
+                Assert.True(Formas.Puesto_Control.Visible)
+                Respuesta = DialogResult.OK
+                Formas.Puesto_Control.MenuItem2.PerformClick()
+                Assert.False(Formas.Puesto_Control.Visible)
+                Assert.True(Formas.TransitoGeneral.Visible)
+                Editar(0)
+                Formas.Puesto_Control.MenuItem2.PerformClick()
+                Assert.False(Formas.Puesto_Control.Visible)
+                Assert.Equal(2, Mensajes.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Teclas_CSTIConLetraYNumerosCamposSoloDigitos()
+        EnPrograma(Filas,
+            Sub()
+                AbrirNueva()
+                With Formas.Puesto_Control
+                    Teclear(.TextBoxCSTI, "1a2b3")
+                    Assert.Equal("A23", .TextBoxCSTI.Text)
+                    For Each caja As TextBox In {.TextBoxBovHem, .TextBoxBovMac, .TextBoxEquHem, .TextBoxEquMac, .TextBoxOviHem, .TextBoxOviMac, .TextBoxCapHem, .TextBoxCapMac,
+                                                 .TextBoxPorHem, .TextBoxPorMac, .TextBoxCamHem, .TextBoxCamMac, .TextBoxAves, .TextBoxCanPro, .TextBoxTransDNI}
+                        Teclear(caja, "4a-5")
+                        Assert.Equal("45", caja.Text)
+                    Next
+                End With
+            End Sub)
+    End Sub
 End Class
