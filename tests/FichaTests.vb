@@ -105,7 +105,7 @@ Public Class FichaTests
                     .MenuItem1.PerformClick()
                 End With
                 Assert.Empty(Mensajes)
-                Assert.Equal({"1 ", "3 REVISADO"}, Leer("SELECT FICHA_ID, OBSERVACION FROM PUESTO_CONTROL_SUP ORDER BY FICHA_ID"))
+                Assert.Equal({"1", "3 REVISADO"}, Leer("SELECT FICHA_ID, OBSERVACION FROM PUESTO_CONTROL_SUP ORDER BY FICHA_ID"))
                 Assert.Equal({"1 S-1", "2 S-2"}, Leer("SELECT SECUENCIAL, PRECINTO FROM PUESTO_CONTROL_SUP_PRECINTO"))
                 Assert.Equal({"12 30 1"}, Leer("SELECT CODIGO_PRODUCTO, CANTIDAD_PRODUCTO, SECUENCIAL FROM PUESTO_CONTROL_SUP_PRODUCTOS"))
             End Sub)

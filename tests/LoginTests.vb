@@ -9,7 +9,7 @@ Public Class LoginTests
                 Formas.Login.MenuItem1.PerformClick()
                 Assert.True(Formas.TransitoGeneral.Visible)
                 Assert.False(Formas.Login.Visible)
-                Assert.Equal({"1 A100 ABIERTO", "2  CERRADO"}, CType(Formas.TransitoGeneral.DataGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+                Assert.Equal({"1 A100 ABIERTO", "2 CERRADO"}, CType(Formas.TransitoGeneral.DataGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(AddressOf Compacto))
                 Assert.Empty(Mensajes)
             End Sub)
     End Sub
