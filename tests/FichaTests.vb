@@ -222,7 +222,7 @@ Public Class FichaTests
 
     <Fact>
     Public Sub Productos_AgregarEditarYEliminar()
-        EnPrograma(Filas,
+        EnPrograma(Filas & "INSERT INTO PUESTO_CONTROL_SUP_PRODUCTOS VALUES ('024', '', 12, 7, '1', 9, 1);",
             Sub()
                 AbrirNueva()
                 With Formas.Puesto_Control
@@ -245,6 +245,7 @@ Public Class FichaTests
                     .DataGrid1.CurrentRowIndex = 1
                     Clic(.ButtonEliminarProd)
                     Assert.Equal({"LECHE -11-LT LT 8"}, .tablaProd.Rows.Cast(Of DataRow).Select(AddressOf Compacto))
+                    Assert.Equal({"0"}, Leer("SELECT COUNT(*) FROM PUESTO_CONTROL_SUP_PRODUCTOS"))
                 End With
                 Assert.Single(Mensajes)
             End Sub)
