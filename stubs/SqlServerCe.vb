@@ -33,8 +33,8 @@ Namespace System.Data.SqlServerCe
     End Class
 
     Public Class SqlCeParameter
-        Public ReadOnly ParameterName As String
-        Public ReadOnly Tipo As DbType?
+        Friend ReadOnly ParameterName As String
+        Friend ReadOnly Tipo As DbType?
         Public Property Value As Object
 
         Public Sub New(ByVal name As String, ByVal type As SqlDbType)
