@@ -4,20 +4,25 @@ Imports System.IO
 Public Class EquipoTests
 
     <Fact>
-    Public Sub QR_PoneElNumeroLeidoEnNCSTI()
+    Public Sub QR_PoneElNumeroLeidoYBuscarLoCarga()
         Dim foto As String = Path.Combine(Directory.GetCurrentDirectory(), "qrpda0.jpg")
         Dim escritor As New ZXing.BarcodeWriter With {.Format = ZXing.BarcodeFormat.QR_CODE, .Options = New ZXing.Common.EncodingOptions With {.Width = 200, .Height = 200}}
-        escritor.Write("A123456").Save(foto, Drawing.Imaging.ImageFormat.Jpeg)
+        escritor.Write("P200").Save(foto, Drawing.Imaging.ImageFormat.Jpeg)
         Try
             EnPrograma(Filas,
                 Sub()
                     AbrirNueva()
+                    Formas.Puesto_Control.ComboBoxTipoCSTI.SelectedIndex = 1
                     Clic(Formas.Puesto_Control.Button5)
-                    Assert.Equal("A123456", Formas.Puesto_Control.TextBoxCSTI.Text)
-                    Assert.Contains(foto, Mensajes)
+                    Assert.Equal("P200", Formas.Puesto_Control.TextBoxCSTI.Text)
+                    ' Busc then loads the certificate that was read.
+                    Clic(Formas.Puesto_Control.ButtonBuscarCSTI)
+                    Assert.Equal({foto, "Se Cargaron los datos correctamente"}, Mensajes)
+                    Assert.Equal("Ok", Formas.Puesto_Control.LabelCSTIResultado.Text)
+                    Assert.Equal({"QUESO -12-KG KG 150", "LECHE -11-LT LT 400"}, Formas.Puesto_Control.tablaProd.Rows.Cast(Of DataRow).Select(AddressOf Compacto))
                     ' The second picture, qrpda1.jpg, is not there.
                     Clic(Formas.Puesto_Control.Button5)
-                    Assert.Equal("A123456", Formas.Puesto_Control.TextBoxCSTI.Text)
+                    Assert.Equal("P200", Formas.Puesto_Control.TextBoxCSTI.Text)
                     Assert.Equal(2, Formas.Puesto_Control.contaFoto)
                 End Sub)
         Finally
