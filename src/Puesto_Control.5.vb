@@ -26,18 +26,17 @@ Partial Public Class Puesto_Control
     End Sub
 
     Private Sub ComboBoxTipoCSTI_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxTipoCSTI.SelectedIndexChanged
-        ' The tab choice depends on the last character of the trimmed type text. "A" shows the
-        ' animal counts tab, and anything else shows the product tab. If the text is empty or
+        ' The tab choice depends on the last character of the trimmed type text. "A" titles the
+        ' animal counts tab, and anything else titles the product tab; the other tab loses its
+        ' title. The TabControl shows a page when its tab is chosen. If the text is empty or
         ' blank, Length - 1 is -1 and Substring throws.
         If ComboBoxTipoCSTI.Text.Trim.Substring(ComboBoxTipoCSTI.Text.Trim.Length - 1, 1) Like "A" Then
-            TabPage5.Show()
             TabPage5.Text = "Animal"
             TabPage6.Hide()
             TabPage6.Text = ""
         Else
             TabPage5.Hide()
             TabPage5.Text = ""
-            TabPage6.Show()
             TabPage6.Text = "Producto"
         End If
     End Sub

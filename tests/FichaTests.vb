@@ -228,6 +228,7 @@ Public Class FichaTests
                 With Formas.Puesto_Control
                     .ComboBoxTipoCSTI.SelectedIndex = 1
                     .RadioButtonCSTI_No.Checked = True
+                    .TabControl1.SelectedTab = .TabPage6
                     Clic(.ButtonAgregarProd)
                     Assert.Equal({"Seleccione un Producto"}, Mensajes)
                     Elegir(.ComboBoxProd, "11-LT")
@@ -282,6 +283,9 @@ Public Class FichaTests
                     Assert.Equal({"Animal", ""}, {.TabPage5.Text, .TabPage6.Text})
                     .ComboBoxTipoCSTI.SelectedIndex = 1
                     Assert.Equal({"", "Producto"}, {.TabPage5.Text, .TabPage6.Text})
+                    ' The Concl. tab shows its own page, not the type's.
+                    .TabControl1.SelectedTab = .TabPage4
+                    Assert.Equal({True, False, False}, {.TabPage4.Visible, .TabPage5.Visible, .TabPage6.Visible})
                     Elegir(.ComboBoxConclu, "DESFAVORABLE")
                     Assert.True(.ComboBoxMedSanit.Enabled)
                     .ComboBoxConclu.SelectedIndex = 0
