@@ -52,7 +52,7 @@ Partial Public Class Puesto_Control
     End Sub
 
     Private Sub ButtonEditarProd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEditarProd.Click
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If DataGrid1.BindingContext(DataGrid1.DataSource).Position = -1 Then
             MessageBox.Show("Seleccione registro a editar")
             Return
         End If
@@ -79,7 +79,7 @@ Partial Public Class Puesto_Control
     End Sub
 
     Private Sub ButtonEliminarProd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEliminarProd.Click
-        If DataGrid1.CurrentRowIndex = -1 Then
+        If DataGrid1.BindingContext(DataGrid1.DataSource).Position = -1 Then
             MessageBox.Show("Seleccione registro a eliminar")
             Return
         End If

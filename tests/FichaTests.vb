@@ -229,8 +229,10 @@ Public Class FichaTests
                     .ComboBoxTipoCSTI.SelectedIndex = 1
                     .RadioButtonCSTI_No.Checked = True
                     .TabControl1.SelectedTab = .TabPage6
+                    Clic(.ButtonEditarProd)
+                    Clic(.ButtonEliminarProd)
                     Clic(.ButtonAgregarProd)
-                    Assert.Equal({"Seleccione un Producto"}, Mensajes)
+                    Assert.Equal({"Seleccione registro a editar", "Seleccione registro a eliminar", "Seleccione un Producto"}, Mensajes)
                     Elegir(.ComboBoxProd, "11-LT")
                     .TextBoxCanPro.Text = "5"
                     Clic(.ButtonAgregarProd)
@@ -248,7 +250,7 @@ Public Class FichaTests
                     Assert.Equal({"LECHE -11-LT LT 8"}, .tablaProd.Rows.Cast(Of DataRow).Select(AddressOf Compacto))
                     Assert.Equal({"0"}, Leer("SELECT COUNT(*) FROM PUESTO_CONTROL_SUP_PRODUCTOS"))
                 End With
-                Assert.Single(Mensajes)
+                Assert.Equal(3, Mensajes.Count)
             End Sub)
     End Sub
 
