@@ -151,15 +151,14 @@ Partial Public Class Puesto_Control
             adapter.Fill(dtset)
             If dtset.Tables(0).Rows.Count > 0 Then
                 LabelCSTIResultado.Text = "Ok"
-                ' These values are assigned without ToString, so a NULL column raises an exception
-                ' here. The Catch then shows it and the remaining fields stay unfilled.
-                TextBoxCFumiga.Text = dtset.Tables(0).Rows(0).Item(8)
-                TextBoxTransportista.Text = dtset.Tables(0).Rows(0).Item(10)
-                TextBoxTransDNI.Text = dtset.Tables(0).Rows(0).Item(11)
-                TextBoxNumLicencia.Text = dtset.Tables(0).Rows(0).Item(12)
-                TextBoxPlaca1.Text = dtset.Tables(0).Rows(0).Item(13)
-                TextBoxPlaca2.Text = dtset.Tables(0).Rows(0).Item(14)
-                TextBoxProductor.Text = dtset.Tables(0).Rows(0).Item(7)
+                ' ToString turns a NULL column, such as a missing second plate, into an empty text.
+                TextBoxCFumiga.Text = dtset.Tables(0).Rows(0).Item(8).ToString
+                TextBoxTransportista.Text = dtset.Tables(0).Rows(0).Item(10).ToString
+                TextBoxTransDNI.Text = dtset.Tables(0).Rows(0).Item(11).ToString
+                TextBoxNumLicencia.Text = dtset.Tables(0).Rows(0).Item(12).ToString
+                TextBoxPlaca1.Text = dtset.Tables(0).Rows(0).Item(13).ToString
+                TextBoxPlaca2.Text = dtset.Tables(0).Rows(0).Item(14).ToString
+                TextBoxProductor.Text = dtset.Tables(0).Rows(0).Item(7).ToString
                 Sede_CSTI = ""
                 tipo_docu_prop = ""
                 nume_docu_prop = ""
@@ -264,19 +263,19 @@ Partial Public Class Puesto_Control
                     adapter.Fill(dtset3)
                     ' A row is expected here because the same CSTI was already found in
                     ' DEFENSA_TRANSITO above.
-                    TextBoxBovHem.Text = dtset3.Tables(0).Rows(0).Item(0)
-                    TextBoxBovMac.Text = dtset3.Tables(0).Rows(0).Item(1)
-                    TextBoxEquHem.Text = dtset3.Tables(0).Rows(0).Item(2)
-                    TextBoxEquMac.Text = dtset3.Tables(0).Rows(0).Item(3)
-                    TextBoxOviHem.Text = dtset3.Tables(0).Rows(0).Item(4)
-                    TextBoxOviMac.Text = dtset3.Tables(0).Rows(0).Item(5)
-                    TextBoxCapHem.Text = dtset3.Tables(0).Rows(0).Item(6)
-                    TextBoxCapMac.Text = dtset3.Tables(0).Rows(0).Item(7)
-                    TextBoxPorHem.Text = dtset3.Tables(0).Rows(0).Item(8)
-                    TextBoxPorMac.Text = dtset3.Tables(0).Rows(0).Item(9)
-                    TextBoxCamHem.Text = dtset3.Tables(0).Rows(0).Item(10)
-                    TextBoxCamMac.Text = dtset3.Tables(0).Rows(0).Item(11)
-                    TextBoxAves.Text = dtset3.Tables(0).Rows(0).Item(12)
+                    TextBoxBovHem.Text = dtset3.Tables(0).Rows(0).Item(0).ToString
+                    TextBoxBovMac.Text = dtset3.Tables(0).Rows(0).Item(1).ToString
+                    TextBoxEquHem.Text = dtset3.Tables(0).Rows(0).Item(2).ToString
+                    TextBoxEquMac.Text = dtset3.Tables(0).Rows(0).Item(3).ToString
+                    TextBoxOviHem.Text = dtset3.Tables(0).Rows(0).Item(4).ToString
+                    TextBoxOviMac.Text = dtset3.Tables(0).Rows(0).Item(5).ToString
+                    TextBoxCapHem.Text = dtset3.Tables(0).Rows(0).Item(6).ToString
+                    TextBoxCapMac.Text = dtset3.Tables(0).Rows(0).Item(7).ToString
+                    TextBoxPorHem.Text = dtset3.Tables(0).Rows(0).Item(8).ToString
+                    TextBoxPorMac.Text = dtset3.Tables(0).Rows(0).Item(9).ToString
+                    TextBoxCamHem.Text = dtset3.Tables(0).Rows(0).Item(10).ToString
+                    TextBoxCamMac.Text = dtset3.Tables(0).Rows(0).Item(11).ToString
+                    TextBoxAves.Text = dtset3.Tables(0).Rows(0).Item(12).ToString
                     ' Locks the fields again after filling them, so the loaded counts stay
                     ' read-only.
                     bloquear()

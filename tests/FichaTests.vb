@@ -144,7 +144,8 @@ Public Class FichaTests
 
     <Fact>
     Public Sub BuscarCSTI_AnimalLlenaLaFichaYSusPrecintos()
-        EnPrograma(Filas,
+        ' The camelid counts are empty (NULL).
+        EnPrograma(Filas.Replace("0, 0, 7)", "NULL, NULL, 7)"),
             Sub()
                 Buscar(0, "A100")
                 With Formas.Puesto_Control
@@ -171,7 +172,8 @@ Public Class FichaTests
 
     <Fact>
     Public Sub BuscarCSTI_ProductoLlenaLosProductosDeSuSede()
-        EnPrograma(Filas,
+        ' No second plate (NULL).
+        EnPrograma(Filas.Replace("'X3L-452', ''", "'X3L-452', NULL"),
             Sub()
                 Buscar(1, "P200")
                 Assert.Equal({"Se Cargaron los datos correctamente"}, Mensajes)
