@@ -363,6 +363,7 @@ Partial Public Class Puesto_Control
             Call desBloqueoCerrado()
 
         Catch ex As Exception
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
     Private Sub Transito1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

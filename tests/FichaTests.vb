@@ -70,6 +70,16 @@ Public Class FichaTests
     End Sub
 
     <Fact>
+    Public Sub Nuevo_ConSedeSinNombreAvisa()
+        EnPrograma(Filas,
+            Sub()
+                Formas.Login.ComboBoxSede.Text = "024"
+                AbrirNueva()
+                Assert.Contains("ArgumentOutOfRangeException", Mensajes.Single)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Grabar_SinElegirAvisaYNoGrabaNada()
         EnPrograma(Filas,
             Sub()
