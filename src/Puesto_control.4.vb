@@ -61,9 +61,9 @@ Partial Public Class Puesto_Control
         variableProd = tablaProd.Rows(DataGrid1.CurrentRowIndex).Item(0).ToString
         TextBoxCanPro.Text = tablaProd.Rows(DataGrid1.CurrentRowIndex).Item(2).ToString
         For i = 0 To ComboBoxProd.Items.Count - 1
-            ' Matches on the last 5 characters of the stored text, which is the code tail plus the
-            ' unit. A stored text shorter than 5 characters makes Substring throw.
-            If ComboBoxProd.Items(i).ToString.EndsWith(variableProd.Substring(variableProd.Length - 5, 5)) Then
+            ' Matches on the stored text from its first "-": the whole code and the unit, such as
+            ' "-12-KG", so "-112-KG" does not match it.
+            If ComboBoxProd.Items(i).ToString.EndsWith(variableProd.Substring(variableProd.IndexOf("-"))) Then
                 ComboBoxProd.SelectedIndex = i
                 ' Setting i to Count ends the loop after this pass, so the first matching item
                 ' wins. If no item matches, the previous selection stays.

@@ -234,7 +234,7 @@ Public Class FichaTests
 
     <Fact>
     Public Sub Productos_AgregarEditarYEliminar()
-        EnPrograma(Filas & "INSERT INTO PUESTO_CONTROL_SUP_PRODUCTOS VALUES ('024', '', 12, 7, '1', 9, 1);",
+        EnPrograma(Filas & "INSERT INTO PUESTO_CONTROL_SUP_PRODUCTOS VALUES ('024', '', 12, 7, '1', 9, 1);INSERT INTO PRODUCTOS_ORIGEN_ANIMAL VALUES (112, 'MANTECA', 'KG');",
             Sub()
                 AbrirNueva()
                 With Formas.Puesto_Control
@@ -261,6 +261,12 @@ Public Class FichaTests
                     Clic(.ButtonEliminarProd)
                     Assert.Equal({"LECHE -11-LT LT 8"}, .tablaProd.Rows.Cast(Of DataRow).Select(AddressOf Compacto))
                     Assert.Equal({"0"}, Leer("SELECT COUNT(*) FROM PUESTO_CONTROL_SUP_PRODUCTOS"))
+                    ' Editing picks the row's own product, not QUESO -12-KG, whose text ends the same.
+                    Elegir(.ComboBoxProd, "112-KG")
+                    Clic(.ButtonAgregarProd)
+                    .DataGrid1.CurrentRowIndex = 1
+                    Clic(.ButtonEditarProd)
+                    Assert.Equal("MANTECA -112-KG", Compacto(.ComboBoxProd.Text))
                 End With
                 Assert.Equal(3, Mensajes.Count)
             End Sub)
