@@ -274,6 +274,7 @@ Partial Public Class Puesto_Control
         Sede_CSTI = ""
         tipo_docu_prop = ""
         nume_docu_prop = ""
+        cargo = ""
 
         ButtonAgregarProd.Text = "Agregar"
         connection.ConnectionString = coneccionPDA

@@ -39,6 +39,10 @@ Public Class FichaTests
     Public Sub Nuevo_GrabaLaFichaConSusPrecintosYProductos()
         EnPrograma(Filas & "INSERT INTO PUESTO_CONTROL_SUP (FICHA_ID) VALUES (6);",
             Sub()
+                ' A CSTI found and left unsaved does not mark the next record as loaded from it.
+                Buscar(0, "A100")
+                Formas.Puesto_Control.MenuItem2.PerformClick()
+                Mensajes.Clear()
                 NuevaFichaCompleta()
                 With Formas.Puesto_Control
                     Assert.Equal("7", .TextBoxNFicha.Text)
@@ -60,8 +64,8 @@ Public Class FichaTests
                 End With
                 Assert.Empty(Mensajes)
                 Dim ficha As DataRow = Consultar("SELECT * FROM PUESTO_CONTROL_SUP WHERE FICHA_ID = 7").Rows(0)
-                Assert.Equal({"024", "", "21", "07", "02", "15", "01", "42", "C", "S", "F", "ANA RUIZ", "4455", "ABC-123", "ABIERTO", "4499", "07", "DESFAVORABLE", "RET", "P"},
-                             {1, 2, 4, 5, 6, 7, 8, 9, 11, 13, 16, 17, 18, 23, 28, 29, 32, 46, 47, 53}.Select(Function(c) ficha(c).ToString))
+                Assert.Equal({"024", "", "", "21", "07", "02", "15", "01", "42", "C", "S", "F", "ANA RUIZ", "4455", "ABC-123", "ABIERTO", "4499", "07", "DESFAVORABLE", "RET", "P"},
+                             {1, 2, 3, 4, 5, 6, 7, 8, 9, 11, 13, 16, 17, 18, 23, 28, 29, 32, 46, 47, 53}.Select(Function(c) ficha(c).ToString))
                 Assert.Equal({"1 S-1 NO", "2 S-2 NO"}, Leer("SELECT SECUENCIAL, PRECINTO, ID FROM PUESTO_CONTROL_SUP_PRECINTO WHERE FICHA_ID = 7"))
                 Assert.Equal({"024 12 30 1"}, Leer("SELECT CODIGO_SEDE, CODIGO_PRODUCTO, CANTIDAD_PRODUCTO, SECUENCIAL FROM PUESTO_CONTROL_SUP_PRODUCTOS WHERE FICHA_ID = 7"))
                 Assert.True(Formas.TransitoGeneral.Visible)
