@@ -151,11 +151,18 @@ Partial Public Class Puesto_Control
             CommandCE.Prepare()
 
             CommandCE.Parameters("@Param1").Value = "A"
+            CommandCE.Parameters("@Param2").Value = DBNull.Value
+            CommandCE.Parameters("@Param3").Value = DBNull.Value
+            CommandCE.Parameters("@Param4").Value = DBNull.Value
+            CommandCE.Parameters("@Param5").Value = DBNull.Value
+            CommandCE.Parameters("@Param6").Value = DBNull.Value
+            CommandCE.Parameters("@Param7").Value = DBNull.Value
 
             CommandCE.ExecuteNonQuery()
             connection.Close()
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            connection.Close()
         End Try
 
         Cursor.Current = Cursors.WaitCursor
@@ -164,6 +171,11 @@ Partial Public Class Puesto_Control
         Dim nombreFoto As String = "qrpda" & contaFoto.ToString & ".jpg"
         ' Verificamos Camara
         Dim tieneCamara As Boolean = SystemState.CameraPresent
+        If Not tieneCamara Then
+            Cursor.Current = Cursors.Default
+            MessageBox.Show("El equipo no tiene cámara")
+            Return
+        End If
         ' Instanciamos dialogo camara
         Dim dialogoFoto As New CameraCaptureDialog
         ' Asignamos resolucion
