@@ -428,6 +428,7 @@ Partial Public Class Puesto_Control
 
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
 #End Region

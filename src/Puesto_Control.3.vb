@@ -4,8 +4,8 @@ Partial Public Class Puesto_Control
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Reloads the destination province list for the chosen department. Any failure is silently
-    ''' ignored, so the list may be left stale or empty.
+    ''' Reloads the destination province list for the chosen department. A failure is shown, and the
+    ''' list keeps its previous items.
     ''' </summary>
     Private Sub ComboBoxDptoDestino_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxDptoDestino.SelectedIndexChanged
         Try
@@ -17,8 +17,8 @@ Partial Public Class Puesto_Control
             command.Parameters.Clear()
             ' Department code is the last two characters of the trimmed item text, so every item
             ' must end in a two-character code. For example, "CUSCO    08" gives "08". With text
-            ' shorter than two characters, Substring throws, the empty Catch swallows it, and the
-            ' province list keeps its previous items.
+            ' shorter than two characters, Substring throws, the Catch shows it, and the province
+            ' list keeps its previous items.
             command.Parameters.AddWithValue("@dpto", ComboBoxDptoDestino.Text.Trim.Substring(ComboBoxDptoDestino.Text.Trim.Length - 2, 2))
             ' Tables are cleared before Fill so that Tables(0) holds only this query's rows and
             ' not a table left from an earlier lookup.
@@ -34,7 +34,7 @@ Partial Public Class Puesto_Control
                 ComboBoxProvDestino.Items.Add(dtset2.Tables(0).Rows(i)(1) + "                                               " + dtset2.Tables(0).Rows(i)(0))
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
 
@@ -61,7 +61,7 @@ Partial Public Class Puesto_Control
                 ComboBoxDistDestino.Items.Add(dtset2.Tables(0).Rows(i)(1) + "                                                     " + dtset2.Tables(0).Rows(i)(0))
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
 
