@@ -98,6 +98,7 @@ Partial Public Class PC_precinto
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            connection.Close()
         End Try
     End Sub
 

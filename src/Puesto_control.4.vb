@@ -16,6 +16,7 @@ Partial Public Class Puesto_Control
             connection.Close()
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            connection.Close()
         End Try
 
     End Sub
