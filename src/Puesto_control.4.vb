@@ -118,6 +118,10 @@ Partial Public Class Puesto_Control
             ' Locks the fields that a found certificate fills in.
             bloquear()
             Me.ComboBoxTipoTrans.BackColor = SystemColors.ScrollBar
+            TextBoxTransportista.BackColor = Color.White
+            TextBoxTransDNI.BackColor = Color.White
+            TextBoxNumLicencia.BackColor = Color.White
+            TextBoxPlaca1.BackColor = Color.White
 
             ' The required-field labels apply only when entering data by hand.
             LblObliga.Visible = False
@@ -384,7 +388,7 @@ Partial Public Class Puesto_Control
         ComboBoxTipoTrans.Enabled = False
         TextBoxTransportista.ReadOnly() = True
         TextBoxTransDNI.ReadOnly() = True
-        TextBoxNumPrecinto.Enabled = True
+        TextBoxNumPrecinto.Enabled = False
         TextBoxNumLicencia.ReadOnly() = True
         TextBoxPlaca1.ReadOnly() = True
         TextBoxPlaca2.ReadOnly() = True
@@ -447,8 +451,8 @@ Partial Public Class Puesto_Control
             ' The length of the whole text is tested, not the caret position. The first-character
             ' rule applies only while the box is empty.
             If (Len(TextBoxCSTI.Text)) < 1 Then
-                ' The first character may not be a digit. Lowercase letters are turned to
-                ' uppercase. Any other character is accepted with a beep.
+                ' The first character must be a letter. Lowercase letters are turned to
+                ' uppercase. Any other character is swallowed with a beep.
                 If Char.IsDigit(e.KeyChar) Then
                     e.Handled = True
                 ElseIf Char.IsLower(e.KeyChar) Then
@@ -456,10 +460,10 @@ Partial Public Class Puesto_Control
                     ' lowercase key.
                     TextBoxCSTI.SelectedText = Char.ToUpper(e.KeyChar)
                     e.Handled = True
-                ElseIf Char.IsControl(e.KeyChar) Then
+                ElseIf Char.IsControl(e.KeyChar) OrElse Char.IsUpper(e.KeyChar) Then
                     e.Handled = False
                 Else
-                    e.Handled = False
+                    e.Handled = True
                     Beep()
                 End If
             Else
