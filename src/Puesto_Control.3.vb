@@ -339,20 +339,18 @@ Partial Public Class Puesto_Control
                 ' stale values.
                 cmd.Parameters.Clear()
                 connection.Close()
-                ' Seal rows are written only when seals were marked present. They are deleted
-                ' before being written again, or only deleted when no seals are marked, so an edit
-                ' replaces the earlier seal rows instead of adding to them or leaving them. A seal
-                ' failure is shown to the user but does not stop the rest of the save.
+                ' The record's seal rows are deleted, and written again only when seals were
+                ' marked present, so an edit replaces the earlier seal rows instead of adding to
+                ' them or leaving them. A seal failure is shown to the user but does not stop the
+                ' rest of the save.
+                PC_precinto.eliminar()
                 If RadioButtonPre1.Checked Then
                     'grabar precinto
                     Try
-                        PC_precinto.eliminar()
                         PC_precinto.grabar()
                     Catch ex As Exception
                         MessageBox.Show(ex.ToString)
                     End Try
-                Else
-                    PC_precinto.eliminar()
                 End If
                 ' Product rows are kept only for the CSTI type at index 1. They are deleted and
                 ' reinserted so that editing a record does not duplicate them.
