@@ -1,4 +1,0 @@
-Partial Class Puesto_Control
-    Inherits System.Windows.Forms.Form
-
-End Class
