@@ -26,7 +26,7 @@ Partial Public Class PC_precinto
 
     End Sub
 
-    Public Sub calcularSecucial()
+    Public Sub calcularSecuencial()
         connection.ConnectionString = coneccionPDA
         command.Connection = connection
         adapter.SelectCommand = command
@@ -42,7 +42,7 @@ Partial Public Class PC_precinto
     End Sub
 
 
-    Private Sub ButtonAgregarPro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAgregarPre.Click
+    Private Sub ButtonAgregarPre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAgregarPre.Click
         Try
 
             ' New rows are flagged "NO", and only rows flagged "NO" can be deleted by
@@ -216,7 +216,7 @@ Partial Public Class PC_precinto
             command.Parameters.Clear()
             command.Parameters.Add("@csti", SqlDbType.NVarChar).Value = Puesto_Control.TextBoxCSTI.Text
             adapter.SelectCommand = command
-            ' dtset is shared with calcularSecucial. Clearing it makes Tables(0) hold only this
+            ' dtset is shared with calcularSecuencial. Clearing it makes Tables(0) hold only this
             ' query's result.
             dtset.Tables.Clear()
 

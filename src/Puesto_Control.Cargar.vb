@@ -367,7 +367,7 @@ Partial Public Class Puesto_Control
             MessageBox.Show(ex.ToString)
         End Try
     End Sub
-    Private Sub Transito1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Puesto_Control_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' These names are used as keys for the grid column styles in cargarDatos, so renaming one
         ' breaks the width settings there.
         tablaProd.Columns.Add("Producto")

@@ -14,14 +14,14 @@ Partial Public Class Puesto_Control
     ''' This form is hidden, not closed, so its field values are still there when it is shown again.
     ''' PC_precinto is shown before cargar runs, and its seal text box is enabled after that.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrecinto.Click
+    Private Sub ButtonPrecinto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrecinto.Click
         PC_precinto.Show()
         PC_precinto.cargar()
         PC_precinto.TextBoxPrecinto.Enabled = True
         Me.Hide()
     End Sub
 
-    Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         A_Destru.Show()
     End Sub
 
@@ -110,7 +110,7 @@ Partial Public Class Puesto_Control
         End If
     End Sub
 
-    Private Sub ButtonCerrar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCerrar.Click
+    Private Sub ButtonCerrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCerrar.Click
 
         ' Only the state text changes here. The controls stay editable until bloqueoCerrado is
         ' called.
