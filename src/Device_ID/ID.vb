@@ -33,8 +33,8 @@ Public Class ID
 
         ' The values at offsets 4, 12 and 16 are positions and a length inside this same buffer.
         Dim Desplazamiento As Integer = BitConverter.ToInt32(OutBuff, 4)
-        Dim Preset As Integer = BitConverter.ToInt32(OutBuff, 12)
-        Dim Prefix As Integer = BitConverter.ToInt32(OutBuff, 16)
+        Dim DesplazamientoPlataforma As Integer = BitConverter.ToInt32(OutBuff, 12)
+        Dim BytesPlataforma As Integer = BitConverter.ToInt32(OutBuff, 16)
         Dim DevIDout As New Text.StringBuilder
         ' The ten bytes at Desplazamiento are printed in hex groups of 8-4-4-4 digits.
         DevIDout.Append(String.Format("{0:X8}-{1:X4}-{2:X4}-{3:X4}-", _
@@ -42,9 +42,9 @@ Public Class ID
                   BitConverter.ToInt16(OutBuff, Desplazamiento + 4), _
                   BitConverter.ToInt16(OutBuff, Desplazamiento + 6), _
                   BitConverter.ToInt16(OutBuff, Desplazamiento + 8)))
-        ' Each of the Prefix bytes starting at Preset adds two hex digits. For example, 6 bytes
-        ' add 12 characters, and 0 bytes add none.
-        For i As Integer = Preset To Preset + (Prefix - 1)
+        ' Each of the BytesPlataforma bytes starting at DesplazamientoPlataforma adds two hex digits.
+        ' For example, 6 bytes add 12 characters, and 0 bytes add none.
+        For i As Integer = DesplazamientoPlataforma To DesplazamientoPlataforma + (BytesPlataforma - 1)
             DevIDout.Append(String.Format("{0:X2}", OutBuff(i)))
         Next
         Return DevIDout.ToString
