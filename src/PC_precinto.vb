@@ -106,7 +106,6 @@ Partial Public Class PC_precinto
         Try
             Dim cn As New SqlCeConnection
             Dim cmd As SqlCeCommand
-            Dim Data As New DataSet
             Dim i As Integer
             cn.ConnectionString = coneccionPDA
             cmd = cn.CreateCommand()
@@ -145,7 +144,7 @@ Partial Public Class PC_precinto
                         cmd.Prepare()
 
                         cmd.Parameters("@Param1").Value = Puesto_Control.TextBoxNFicha.Text
-                        cmd.Parameters("@Param2").Value = Val(i + 1).ToString
+                        cmd.Parameters("@Param2").Value = (i + 1).ToString
                         cmd.Parameters("@Param3").Value = tablaPrecinto.Rows(i).Item(0).ToString.Trim
                         cmd.Parameters("@Param4").Value = "1"
                         ' The ID column receives the origin flag, "SI" or "NO".

@@ -151,7 +151,7 @@ Partial Public Class Puesto_Control
             ' fields, and 18-20 are sede and owner document. Adding or reordering columns shifts
             ' all of them.
             command.CommandText = "SELECT CODI_DEPA_ORI, CODI_PROV_ORI, CODI_DIST_ORI, FLAG_PROP_TRA, CODI_DEPA_DES, CODI_PROV_DES, CODI_DIST_DES,NOMB_RESP_CER, NUMERO_DESINFECCION, TIPO_TRAN_MOV, NOMB_TRAN_TRA, NUME_TRAN_DNI, NUME_BREV_TRA, NUME_PLAC_TRA, NUME_PLAC_TRA_2,OBSE_CERT_TRA, TIPO_CSTI_TRA, CODI_PROD_PRO, CODI_SEDE_SED, NUME_DOCU_DNI, TIPO_DOCU_DOC FROM DEFENSA_TRANSITO WHERE NUME_CSTI_TRA = @csti"
-            command.Parameters.AddWithValue("@csti", TextBoxCSTI.Text.ToString)
+            command.Parameters.AddWithValue("@csti", TextBoxCSTI.Text)
             dtset.Tables.Clear()
             adapter.Fill(dtset)
             If dtset.Tables(0).Rows.Count > 0 Then
@@ -231,7 +231,7 @@ Partial Public Class Puesto_Control
 
                 ' Choosing the combos above ran their handlers, which clear the shared command's
                 ' parameters, so @csti is added again for the seal and product queries.
-                command.Parameters.AddWithValue("@csti", TextBoxCSTI.Text.ToString)
+                command.Parameters.AddWithValue("@csti", TextBoxCSTI.Text)
                 command.CommandText = "SELECT NUME_PREC_TRA FROM DEFENSA_PRECINTO WHERE NUME_CSTI_TRA = @csti"
                 adapter.SelectCommand = command
                 dtset3.Tables.Clear()
@@ -371,7 +371,6 @@ Partial Public Class Puesto_Control
 
     End Sub
     Public Sub bloquear()
-        ComboBoxDptoOrigen.Enabled = False
         ComboBoxDptoOrigen.Enabled = False
         ComboBoxProvOrigen.Enabled = False
         ComboBoxDistOrigen.Enabled = False

@@ -389,7 +389,6 @@ Partial Public Class Puesto_Control
             Dim cmd As SqlCeCommand = connection.CreateCommand()
             cmd.CommandText = "INSERT INTO PUESTO_CONTROL_SUP_PRODUCTOS(CODIGO_SEDE, NUMERO_CSTI, CODIGO_PRODUCTO, CANTIDAD_PRODUCTO, PDA, FICHA_ID, SECUENCIAL ) values(@Param1, @Param2, @Param3, @Param4, @Param5, @Param6, @Param7 )"
             Dim v() As String
-            Dim v1 As String
             Dim param As SqlCeParameter
             param = New SqlCeParameter("@Param1", SqlDbType.NVarChar)
             cmd.Parameters.Add(param)
@@ -407,9 +406,8 @@ Partial Public Class Puesto_Control
             cmd.Parameters.Add(param)
             ' The connection is opened once for the whole loop and closed after the last row.
             connection.Open()
-            For i As Object = 0 To tablaProd.Rows.Count - 1
+            For i As Integer = 0 To tablaProd.Rows.Count - 1
                 cmd.Prepare()
-                v1 = tablaProd.Rows(i).Item(0).ToString.Trim
                 ' Column 0 holds text of the form "name-code", and v(1) is the part after the
                 ' first hyphen. For example, "LECHE-45" gives 45. Text without a hyphen makes v(1)
                 ' throw, which stops the loop and leaves earlier rows already inserted.

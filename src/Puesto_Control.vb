@@ -97,14 +97,11 @@ Partial Public Class Puesto_Control
     Dim connection As New SqlCeConnection
     Dim command As New SqlCeCommand
     ''' <summary>
-    ''' The form keeps five separate DataSets, so results loaded into one do not clear another.
+    ''' The form keeps three separate DataSets, so results loaded into one do not clear another.
     ''' </summary>
     Dim dtset As New DataSet
     Dim dtset2 As New DataSet
     Dim dtset3 As New DataSet
-    Dim dtset4 As New DataSet
-    Dim dtset5 As New DataSet
-    Dim busqueda As String = "A"
 
     Dim i As Integer
 

@@ -24,10 +24,9 @@ Public Class ID
         ' An identifier longer than 256 bytes makes the call fail, and the function then returns
         ' Nothing.
         Dim OutBuff() As Byte = New Byte(255) {}
-        Dim ModuloBuffer As Integer = OutBuff.Length
         BytesOut = 0
         If Not KernelIoControl(IOCTL_HAL_GET_DEVICEID, _
-           IntPtr.Zero, 0, OutBuff, ModuloBuffer, BytesOut) Then
+           IntPtr.Zero, 0, OutBuff, OutBuff.Length, BytesOut) Then
             Return Nothing
         End If
 
